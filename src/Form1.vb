@@ -53,7 +53,7 @@ Friend Class Form1
 				Edge1_1.Enabled = False
 				Edge2_1.Enabled = False
 				' Restores the normal background, clearing the overflow colour.
-				LblFifolen1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				LblFifolen1.BackColor = System.Drawing.SystemColors.Control
 				EtcMessage1.Text = "ログ中"
 			End If
 		Else
@@ -101,7 +101,7 @@ Friend Class Form1
 				Divider2.Enabled = False
 				Edge1_2.Enabled = False
 				Edge2_2.Enabled = False
-				LblFifolen2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				LblFifolen2.BackColor = System.Drawing.SystemColors.Control
 				EtcMessage2.Text = "ログ中"
 			End If
 		Else
@@ -147,7 +147,7 @@ Friend Class Form1
 				Divider3.Enabled = False
 				Edge1_3.Enabled = False
 				Edge2_3.Enabled = False
-				LblFifolen3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				LblFifolen3.BackColor = System.Drawing.SystemColors.Control
 				EtcMessage3.Text = "ログ中"
 			End If
 		Else
