@@ -64,6 +64,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ConnectionMonitor_DisablesAndResetsOnUnplug_EnablesOnReplug()
+        Dim Controls = Settings().SelectMany(Function(c) c).Concat({Form.CmdStart1, Form.CmdStart2, Form.CmdStart3}).ToArray()
         Form.CmdStart1.PerformClick()
         ' A measuring tick would report the missing device in a message box; slowed down, it
         ' leaves the monitor to see the unplug first.
@@ -72,11 +73,11 @@ Public Class Form1Tests
         PumpUntil(Function() Not Form.CmdStart1.Enabled)
         Assert.Equal("ログ開始", Form.CmdStart1.Text)
         Assert.False(Form.MeasTimer1.Enabled)
-        Assert.All(Settings().SelectMany(Function(c) c).Concat({Form.CmdStart2, Form.CmdStart3}), Sub(c) Assert.False(c.Enabled))
+        Assert.All(Controls, Sub(c) Assert.False(c.Enabled))
 
         IO.Directory.CreateDirectory(DeviceDir)
         PumpUntil(Function() Form.CmdStart1.Enabled)
-        Assert.All(Settings().SelectMany(Function(c) c).Concat({Form.CmdStart2, Form.CmdStart3}), Sub(c) Assert.True(c.Enabled))
+        Assert.All(Controls, Sub(c) Assert.True(c.Enabled))
     End Sub
 
     <Fact>
