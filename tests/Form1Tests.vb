@@ -24,20 +24,17 @@ Public Class Form1Tests
         If IO.Directory.Exists(DeviceDir) Then IO.Directory.Delete(DeviceDir, True)
     End Sub
 
-    Private Sub Pump(ByVal Milliseconds As Integer)
+    ''' <summary>Runs the window's messages and timers for Milliseconds, or until Condition holds.</summary>
+    Private Sub Pump(ByVal Milliseconds As Integer, Optional ByVal Condition As Func(Of Boolean) = Nothing)
         Dim Watch = Stopwatch.StartNew()
-        While Watch.ElapsedMilliseconds < Milliseconds
+        While Not (Condition IsNot Nothing AndAlso Condition()) AndAlso Watch.ElapsedMilliseconds < Milliseconds
             Application.DoEvents()
             Threading.Thread.Sleep(5)
         End While
     End Sub
 
     Private Sub PumpUntil(ByVal Condition As Func(Of Boolean), Optional ByVal Milliseconds As Integer = 5000)
-        Dim Watch = Stopwatch.StartNew()
-        While Not Condition() AndAlso Watch.ElapsedMilliseconds < Milliseconds
-            Application.DoEvents()
-            Threading.Thread.Sleep(5)
-        End While
+        Pump(Milliseconds, Condition)
         Assert.True(Condition(), "the window did not get there in time")
     End Sub
 
