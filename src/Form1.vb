@@ -288,6 +288,11 @@ Friend Class Form1
 		' The arrays are passed by their first element and filled from there, which is why they
 		' are sized to 512 entries.
 		Err = Tusbs03cn4_Fifo_Read(DevId, 0, Buffer, Msw(0), Lsw(0))
+		If Err Then
+			Call ErrMes(Err)
+			MeasTimer1.Enabled = False
+			Exit Sub
+		End If
 		Count = Buffer - 1
 		For i = 0 To Count
 			' The device returns each count as two 16-bit halves, joined here in Decimal so the
@@ -348,6 +353,11 @@ Friend Class Form1
 		If Buffer = 0 Then Exit Sub
 		
 		Err = Tusbs03cn4_Fifo_Read(DevId, 1, Buffer, Msw(0), Lsw(0))
+		If Err Then
+			Call ErrMes(Err)
+			MeasTimer2.Enabled = False
+			Exit Sub
+		End If
 		Count = Buffer - 1
 		For i = 0 To Count
 			Data = CDec(Lsw(i)) + CDec(Msw(i)) * 65536
@@ -398,6 +408,11 @@ Friend Class Form1
 		If Buffer = 0 Then Exit Sub
 		
 		Err = Tusbs03cn4_Fifo_Read(DevId, 2, Buffer, Msw(0), Lsw(0))
+		If Err Then
+			Call ErrMes(Err)
+			MeasTimer3.Enabled = False
+			Exit Sub
+		End If
 		Count = Buffer - 1
 		For i = 0 To Count
 			Data = CDec(Lsw(i)) + CDec(Msw(i)) * 65536
