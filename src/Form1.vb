@@ -441,7 +441,7 @@ Friend Class Form1
 	Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
 		
 		' USB-SCN1.0が接続されているかの状態保持変数を参照
-		If Tusbs03cn4_Chk(0) = 0 Then
+		If Tusbs03cn4_Chk(DevId) = 0 Then
 			' Controls are switched only when the state changes, not on every 300 ms tick.
 			If ConnectState = False Then
 				Call EnableDisableControl(True)
