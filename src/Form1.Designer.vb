@@ -19,7 +19,6 @@ Partial Friend Class Form1
 	'Windows フォーム デザイナを使用して変更できます。  
 	'コード エディタを使って変更しないでください。
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-		Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Form1))
 		Me.components = New System.ComponentModel.Container()
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
 		Me.ToolTip1.Active = True
