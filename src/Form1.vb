@@ -259,7 +259,7 @@ Friend Class Form1
 	'******************************************************************************************************
 	Private Sub MeasTimer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MeasTimer1.Tick
 		
-		Dim i, Count As Short
+		Dim i As Short
 		Dim Msw(511) As Integer
 		Dim Lsw(511) As Integer
 		Dim Buffer As Short
@@ -293,8 +293,7 @@ Friend Class Form1
 			MeasTimer1.Enabled = False
 			Exit Sub
 		End If
-		Count = Buffer - 1
-		For i = 0 To Count
+		For i = 0 To Buffer - 1
 			' The device returns each count as two 16-bit halves, joined here in Decimal so the
 			' full 32-bit value fits. For example, Msw 1 and Lsw 5 give 65541.
 			Data = CDec(Lsw(i)) + CDec(Msw(i)) * 65536
@@ -330,7 +329,7 @@ Friend Class Form1
 	'******************************************************************************************************
 	Private Sub MeasTimer2_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MeasTimer2.Tick
 		
-		Dim i, Count As Short
+		Dim i As Short
 		Dim Msw(511) As Integer
 		Dim Lsw(511) As Integer
 		Dim Buffer As Short
@@ -358,8 +357,7 @@ Friend Class Form1
 			MeasTimer2.Enabled = False
 			Exit Sub
 		End If
-		Count = Buffer - 1
-		For i = 0 To Count
+		For i = 0 To Buffer - 1
 			Data = CDec(Lsw(i)) + CDec(Msw(i)) * 65536
 			If Data < PreCount(1) Then
 				DataStr = CStr(CDec(4294967296) + Data - PreCount(1))
@@ -385,7 +383,7 @@ Friend Class Form1
 	'******************************************************************************************************
 	Private Sub MeasTimer3_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MeasTimer3.Tick
 		
-		Dim i, Count As Short
+		Dim i As Short
 		Dim Msw(511) As Integer
 		Dim Lsw(511) As Integer
 		Dim Buffer As Short
@@ -413,8 +411,7 @@ Friend Class Form1
 			MeasTimer3.Enabled = False
 			Exit Sub
 		End If
-		Count = Buffer - 1
-		For i = 0 To Count
+		For i = 0 To Buffer - 1
 			Data = CDec(Lsw(i)) + CDec(Msw(i)) * 65536
 			If Data < PreCount(2) Then
 				DataStr = CStr(CDec(4294967296) + Data - PreCount(2))
